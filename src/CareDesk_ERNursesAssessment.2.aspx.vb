@@ -56,7 +56,7 @@ Partial Public Class CareDesk_ERNursesAssessment
 
                 _objCareDeskdto.PASTMEDHISTORY = String.Join(", ", (From item As ListItem In chkpastmedicalItems.Items
                                                                     Where item.Selected
-                                                                Select item.Value).ToArray())
+                                                                Select item.Text).ToArray())
 
 
                 If txtLMP.Value <> "" Then

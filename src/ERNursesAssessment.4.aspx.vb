@@ -171,14 +171,14 @@ Partial Class CareDesk_ERNursesAssessment
                         If dtItemsN.Select("NRC_DESC='" & CType(.FindControl("txtNursingNote"), HtmlControls.HtmlTextArea).Value.Replace("'", "''") & "' AND nrdDate='" & CType(.FindControl("txtTimeNursingNote"), HtmlControls.HtmlInputText).Value.Replace("'", "''") & "'").Count = 0 Then
                             drN = dtItemsN.NewRow
                             CounterN = CounterN + 1
+                            drN.Item("slno") = CounterN
+                            drN.Item("NRN_SLNO") = CounterN
                         Else
                             objGenfun.RunScript(Me, "ShowError('Warning','Notes already added');", False)
                             Exit Sub
                         End If
                     End If
 
-                    drN.Item("slno") = CounterN
-                    drN.Item("NRN_SLNO") = CounterN
                     drN.Item("NRC_DESC") = CType(.FindControl("txtNursingNote"), HtmlControls.HtmlTextArea).Value.Replace("'", "''").Trim()
                     If objGenfun.ConvertToDate(CType(.FindControl("txtTimeNursingNote"), HtmlControls.HtmlInputText).Value, msgDateTime, "dd/MM/yyyy HH:mm") = True Then
                         drN.Item("nrdDate") = CType(.FindControl("txtTimeNursingNote"), HtmlControls.HtmlInputText).Value

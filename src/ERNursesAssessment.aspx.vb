@@ -221,6 +221,7 @@ Partial Class CareDesk_ERNursesAssessment
             ' The format puts the day before the month and uses a 24-hour clock with seconds, so
             ' the text must match it exactly.
             _genFun.ConvertToDate(Request("ENTDate"), dtEntDate, "dd/MM/yyyy HH:mm:ss")
+            LoadPrevNextAssessments(dtEntDate, CInt(Request("NASLNO")))
         Else
             LoadPatientDetails()
         End If

@@ -68,6 +68,35 @@ Public Class Site
         Return If(m.Success, Attribute(m.Value, "value"), Nothing)
     End Function
 
+    ''' <summary>The names of the inputs whose name ends with the text, in page order.</summary>
+    Public Function Names(ByVal nameEnd As String) As List(Of String)
+        Return Regex.Matches(Html, "<(?:input|textarea|select)\b[^>]*\sname=""[^""]*" & Regex.Escape(nameEnd) & """[^>]*>").Cast(Of Match).Select(Function(m) Attribute(m.Value, "name")).ToList()
+    End Function
+
+    ''' <summary>The values of the inputs whose name ends with the text, in page order.</summary>
+    Public Function Values(ByVal nameEnd As String) As List(Of String)
+        Return Regex.Matches(Html, "<input\b[^>]*\sname=""[^""]*" & Regex.Escape(nameEnd) & """[^>]*>").Cast(Of Match).Select(Function(m) Attribute(m.Value, "value")).ToList()
+    End Function
+
+    ''' <summary>The fields and values given, in pairs, with a click on the image button named last.</summary>
+    Public Shared Function Posted(ByVal ParamArray pairs As String()) As Dictionary(Of String, String)
+        Dim d As New Dictionary(Of String, String)
+        For i As Integer = 0 To pairs.Length - 2 Step 2
+            d(pairs(i)) = pairs(i + 1)
+        Next
+        If pairs.Length Mod 2 = 1 Then
+            d(pairs(pairs.Length - 1) & ".x") = "5"
+            d(pairs(pairs.Length - 1) & ".y") = "5"
+        End If
+        Return d
+    End Function
+
+    ''' <summary>The text of the last ShowError that the page's scripts call.</summary>
+    Public Function Warning() As String
+        Dim m As MatchCollection = Regex.Matches(Html, "ShowError\('\w+','([^']*)'\)")
+        Return If(m.Count = 0, "", m(m.Count - 1).Groups(1).Value.Trim())
+    End Function
+
     Public Shared Function Sql(ByVal text As String, ByVal ParamArray args As Object()) As Object
         Using conn As New NpgsqlConnection(Connection)
             conn.Open()
