@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# Builds the page, lays out the site in web/, starts PostgreSQL with the schema and the README's
+# Builds the page, lays out the site in web/ (with the script libraries of package.json), starts PostgreSQL with the schema and the README's
 # example, fastcgi-mono-server4 and nginx on 127.0.0.1:8080, and prints the sign-in address that
 # opens the page for the example patient. Run again to restart the web host.
 set -euo pipefail
@@ -12,6 +12,10 @@ dotnet build -c Release -nologo -v:q src/App.vbproj
 dotnet build -c Release -nologo -v:q stubs/SignIn/SignIn.vbproj
 cp src/bin/Release/*.dll stubs/SignIn/bin/Release/SignIn.dll web/bin/
 cp stubs/SignIn/SignIn.ashx web/
+[ -d node_modules/jquery-datetimepicker ] || npm ci --no-audit --no-fund
+mkdir -p web/Scripts web/CSS
+cp node_modules/jquery/dist/jquery.min.js node_modules/jquery-datetimepicker/build/jquery.datetimepicker.full.min.js web/Scripts/
+cp node_modules/jquery-datetimepicker/build/jquery.datetimepicker.min.css web/CSS/jquery.datetimepicker.css
 
 pg_ctlcluster 15 main status >/dev/null 2>&1 || pg_ctlcluster 15 main start
 psql_() { runuser -u postgres -- psql -v ON_ERROR_STOP=1 -q "$@"; }
@@ -29,7 +33,7 @@ sed "s|@RUN@|$run|g" scripts/nginx.conf > "$run/nginx.conf"
 nginx -c "$run/nginx.conf"
 
 for i in $(seq 1 60); do
-  curl -s -o /dev/null http://127.0.0.1:8080/SignIn.ashx && break
+  curl -sf -o /dev/null http://127.0.0.1:8080/SignIn.ashx && break
   sleep 1
 done
 visit=$(date +%d/%m/%Y)

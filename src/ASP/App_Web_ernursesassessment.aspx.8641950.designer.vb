@@ -152,6 +152,9 @@ Partial Public Class caredesk_ernursesassessment_aspx
         updatepanel1.ContentTemplate = New System.Web.UI.CompiledTemplateBuilder(AddressOf Me.__BuildControl__control9)
         updatepanel1.ID = "updatepanel1"
         updatepanel1.UpdateMode = System.Web.UI.UpdatePanelUpdateMode.Conditional
+        ' No control directly in updatepanel1 posts back. Without this, Mono's UpdatePanel writes a
+        ' refreshed nested panel into updatepanel1's content, which is not sent, and the panel is lost.
+        updatepanel1.ChildrenAsTriggers = False
         __BuildControlupdatepanel1 = updatepanel1
     End Function
 
