@@ -51,4 +51,14 @@ Public Class NotesTests
         Assert.Equal("Notes already added", AddNote(browser, page, Today & " 09:00", "Vitals taken"))
         Assert.Equal({"Vitals taken"}, browser.Values("$hdnNRDesc"))
     End Sub
+
+    <Fact>
+    Public Sub APartialPostbackSendsTheNestedNotesPanel()
+        Dim id As String = Site.NewId()
+        Dim page As String = Site.NewVisit(id)
+        Dim browser As New Site(id, "Nurse " & id, id)
+        browser.Open(page)
+        Dim delta As String = browser.Post(page, Site.Posted(browser.Names("txtTimeNursingNote")(0), Today & " 09:00", browser.Names("txtNursingNote")(0), "Vitals taken", browser.Names("$ImagebtnAdd")(0)), "updatepanel2")
+        Assert.Matches("\|updatePanel\|updatepanel2\|[^|]*value=""Vitals taken""", delta)
+    End Sub
 End Class

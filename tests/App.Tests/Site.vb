@@ -26,12 +26,20 @@ Public Class Site
     End Function
 
     ''' <summary>Posts the page's form back as a browser would, with the values changed.</summary>
-    Public Function Post(ByVal pathAndQuery As String, ByVal changes As Dictionary(Of String, String)) As String
+    Public Function Post(ByVal pathAndQuery As String, ByVal changes As Dictionary(Of String, String), Optional ByVal asyncPanel As String = Nothing) As String
         Dim fields As Dictionary(Of String, String) = FormFields(Html)
         For Each change In changes
             If change.Value Is Nothing Then fields.Remove(change.Key) Else fields(change.Key) = change.Value
         Next
-        Dim response = Client.PostAsync(Root & pathAndQuery, New FormUrlEncodedContent(fields)).Result
+        Dim request As New HttpRequestMessage(HttpMethod.Post, Root & pathAndQuery) With {.Content = New FormUrlEncodedContent(fields)}
+        If asyncPanel IsNot Nothing Then
+            ' A partial postback, as the page's ScriptManager sends it from the browser.
+            fields("ScriptManager1") = asyncPanel & "|" & changes.Keys.Last().Replace(".y", "")
+            fields("__ASYNCPOST") = "true"
+            request.Content = New FormUrlEncodedContent(fields)
+            request.Headers.Add("X-MicrosoftAjax", "Delta=true")
+        End If
+        Dim response = Client.SendAsync(request).Result
         Html = response.Content.ReadAsStringAsync().Result
         Return Html
     End Function
