@@ -31,14 +31,13 @@ Public Class Site
         For Each change In changes
             If change.Value Is Nothing Then fields.Remove(change.Key) Else fields(change.Key) = change.Value
         Next
-        Dim request As New HttpRequestMessage(HttpMethod.Post, Root & pathAndQuery) With {.Content = New FormUrlEncodedContent(fields)}
         If asyncPanel IsNot Nothing Then
             ' A partial postback, as the page's ScriptManager sends it from the browser.
             fields("ScriptManager1") = asyncPanel & "|" & changes.Keys.Last().Replace(".y", "")
             fields("__ASYNCPOST") = "true"
-            request.Content = New FormUrlEncodedContent(fields)
-            request.Headers.Add("X-MicrosoftAjax", "Delta=true")
         End If
+        Dim request As New HttpRequestMessage(HttpMethod.Post, Root & pathAndQuery) With {.Content = New FormUrlEncodedContent(fields)}
+        If asyncPanel IsNot Nothing Then request.Headers.Add("X-MicrosoftAjax", "Delta=true")
         Dim response = Client.SendAsync(request).Result
         Html = response.Content.ReadAsStringAsync().Result
         Return Html
