@@ -14,7 +14,7 @@ Partial Public Class CareDesk_ERNursesAssessment
     Inherits System.Web.UI.Page
 
 
-    Public Sub FillCareDeskDTO()
+    Public Function FillCareDeskDTO() As Boolean
         Dim objGen As New GenFunction
         Try
             If Request("Pt_No").Length > 0 Then
@@ -100,7 +100,7 @@ Partial Public Class CareDesk_ERNursesAssessment
                     Else
                         objGen.RunScript(Me, "ShowError('Warning','Invalid informed datetime'); $('#txtInformedTimeDr1').focus(); ", False)
                         objGen.RunScript(Me, "DrawDatePicker();", False)
-                        Exit Sub
+                        Return False
                     End If
 
                 Else _objCareDeskdto.INFORMDATE = Nothing
@@ -396,10 +396,12 @@ Partial Public Class CareDesk_ERNursesAssessment
 
 
             End If
+            Return True
         Catch ex As Exception
             objGen.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + HttpContext.Current.Request.RawUrl, ex, "", "")
+            Return False
         End Try
-    End Sub
+    End Function
 
 
 End Class

@@ -99,10 +99,10 @@ Partial Class CareDesk_ERNursesAssessment
                     dr = dt.Select("slno='" & CType(FooterItem.FindControl("hidFootItemSlno"), HtmlInputHidden).Value & "'").FirstOrDefault
                 Else
 
-                    ' Duplicates are judged on location, intensity, duration and frequency only;
-                    ' character and radiation do not count. Single quotes are doubled because the
-                    ' values are placed inside DataTable expression literals.
-                    If dt.Select("NP_location='" & CType(FooterItem.FindControl("hdnFooterLocation"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_INTENSITY='" & CType(FooterItem.FindControl("hidFooterIntensity"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_DURATION='" & CType(FooterItem.FindControl("hidFooterDuration"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_FREQ='" & CType(FooterItem.FindControl("hidFooterFrequency"), HtmlInputHidden).Value.Replace("'", "''") & "' ").Count = 0 Then
+                    ' Duplicates are judged on location, intensity, duration and frequency only,
+                    ' among rows not deleted; character and radiation do not count. Single quotes
+                    ' are doubled because the values are placed inside DataTable expression literals.
+                    If dt.Select("NP_location='" & CType(FooterItem.FindControl("hdnFooterLocation"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_INTENSITY='" & CType(FooterItem.FindControl("hidFooterIntensity"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_DURATION='" & CType(FooterItem.FindControl("hidFooterDuration"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_FREQ='" & CType(FooterItem.FindControl("hidFooterFrequency"), HtmlInputHidden).Value.Replace("'", "''") & "' AND ItemCancel<>'C'").Count = 0 Then
                         dr = dt.NewRow()
                         intSLNo = intSLNo + 1
                         dr("slno") = intSLNo
@@ -124,7 +124,7 @@ Partial Class CareDesk_ERNursesAssessment
                 ' An edited row is already in the table and now matches itself, so it is not added
                 ' twice. A new detached row still matches nothing after the check above, so it is
                 ' added.
-                If dt.Select("NP_location='" & CType(FooterItem.FindControl("hdnFooterLocation"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_INTENSITY='" & CType(FooterItem.FindControl("hidFooterIntensity"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_DURATION='" & CType(FooterItem.FindControl("hidFooterDuration"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_FREQ='" & CType(FooterItem.FindControl("hidFooterFrequency"), HtmlInputHidden).Value.Replace("'", "''") & "' ").Count = 0 Then
+                If dt.Select("NP_location='" & CType(FooterItem.FindControl("hdnFooterLocation"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_INTENSITY='" & CType(FooterItem.FindControl("hidFooterIntensity"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_DURATION='" & CType(FooterItem.FindControl("hidFooterDuration"), HtmlInputHidden).Value.Replace("'", "''") & "' AND NP_FREQ='" & CType(FooterItem.FindControl("hidFooterFrequency"), HtmlInputHidden).Value.Replace("'", "''") & "' AND ItemCancel<>'C'").Count = 0 Then
                     dt.Rows.Add(dr)
                 End If
                 FooterItem = Nothing

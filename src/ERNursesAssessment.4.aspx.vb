@@ -81,9 +81,9 @@ Partial Class CareDesk_ERNursesAssessment
             _objCareDeskdto.DMDISTIME = Date.MinValue
         End If
 
-        FillCareDeskDTO()
+        Dim Filled As Boolean = FillCareDeskDTO()
         Dim RtnVal As Boolean
-        If Request("Pt_No").Length > 0 Then
+        If Filled AndAlso Request("Pt_No") <> "" Then
             RtnVal = _objCaredeskBLL.SaveERCareDeskNote(_objCareDeskdto, Nothing, "")
 
             _genFun.RunScript(Me, "$('#Allergies').contents().find('#btSave').trigger('click');", False)
@@ -95,6 +95,8 @@ Partial Class CareDesk_ERNursesAssessment
                     _genFun.RunScript(Me, "ShowError('Info','Data Saved');", False)
                     _genFun.RunScript(Me, "document.location.reload();", False)
                 End With
+            Else
+                _genFun.RunScript(Me, "ShowError('Error','Unable to save nurse assessments');", False)
             End If
         Else
             _genFun.RunScript(Me, "ShowError('Error','Unable to save nurse assessments');", False)
@@ -168,7 +170,7 @@ Partial Class CareDesk_ERNursesAssessment
                     If dtItemsN.Select("slno='" & CType(.FindControl("hidFootItemSlno"), HtmlControls.HtmlInputHidden).Value.Replace("'", "''") & "'").Count <> 0 Then
                         drN = dtItemsN.Select("slno='" & CType(.FindControl("hidFootItemSlno"), HtmlControls.HtmlInputHidden).Value.Replace("'", "''") & "'").FirstOrDefault
                     Else
-                        If dtItemsN.Select("NRC_DESC='" & CType(.FindControl("txtNursingNote"), HtmlControls.HtmlTextArea).Value.Replace("'", "''") & "' AND nrdDate='" & CType(.FindControl("txtTimeNursingNote"), HtmlControls.HtmlInputText).Value.Replace("'", "''") & "'").Count = 0 Then
+                        If dtItemsN.Select("NRC_DESC='" & CType(.FindControl("txtNursingNote"), HtmlControls.HtmlTextArea).Value.Replace("'", "''") & "' AND nrdDate='" & CType(.FindControl("txtTimeNursingNote"), HtmlControls.HtmlInputText).Value.Replace("'", "''") & "' AND ItemCancel<>'C'").Count = 0 Then
                             drN = dtItemsN.NewRow
                             CounterN = CounterN + 1
                             drN.Item("slno") = CounterN
@@ -179,7 +181,7 @@ Partial Class CareDesk_ERNursesAssessment
                         End If
                     End If
 
-                    drN.Item("NRC_DESC") = CType(.FindControl("txtNursingNote"), HtmlControls.HtmlTextArea).Value.Replace("'", "''").Trim()
+                    drN.Item("NRC_DESC") = CType(.FindControl("txtNursingNote"), HtmlControls.HtmlTextArea).Value.Trim()
                     If objGenfun.ConvertToDate(CType(.FindControl("txtTimeNursingNote"), HtmlControls.HtmlInputText).Value, msgDateTime, "dd/MM/yyyy HH:mm") = True Then
                         drN.Item("nrdDate") = CType(.FindControl("txtTimeNursingNote"), HtmlControls.HtmlInputText).Value
                     Else
@@ -194,7 +196,7 @@ Partial Class CareDesk_ERNursesAssessment
                     drN.Item("us_code") = Session("UserCode")
                     drN.Item("username") = Session("username")
 
-                    If dtItemsN.Select("NRC_DESC='" & CType(.FindControl("txtNursingNote"), HtmlControls.HtmlTextArea).Value.Replace("'", "''") & "' AND nrdDate='" & CType(.FindControl("txtTimeNursingNote"), HtmlControls.HtmlInputText).Value.Replace("'", "''") & "'").Count = 0 Then
+                    If dtItemsN.Select("NRC_DESC='" & CType(.FindControl("txtNursingNote"), HtmlControls.HtmlTextArea).Value.Replace("'", "''") & "' AND nrdDate='" & CType(.FindControl("txtTimeNursingNote"), HtmlControls.HtmlInputText).Value.Replace("'", "''") & "' AND ItemCancel<>'C'").Count = 0 Then
                         dtItemsN.Rows.Add(drN)
                     End If
                 End With

@@ -453,17 +453,17 @@ Partial Class CareDesk_ERNursesAssessment
                             ' H, C, D, W and "Others" map to fixed items. Any other non-empty text
                             ' counts as a free-text instruction: it selects the Others item and is
                             ' copied into the text box.
-                            If drNurseAssessment("NAC_INSTRUCTIONS") = "H" Then
+                            If drNurseAssessment("NAC_INSTRUCTIONS").ToString = "H" Then
                                 chkLsInstructions.SelectedValue = "0"
-                            ElseIf drNurseAssessment("NAC_INSTRUCTIONS") = "C" Then
+                            ElseIf drNurseAssessment("NAC_INSTRUCTIONS").ToString = "C" Then
                                 chkLsInstructions.SelectedValue = "1"
-                            ElseIf drNurseAssessment("NAC_INSTRUCTIONS") = "D" Then
+                            ElseIf drNurseAssessment("NAC_INSTRUCTIONS").ToString = "D" Then
                                 chkLsInstructions.SelectedValue = "2"
-                            ElseIf drNurseAssessment("NAC_INSTRUCTIONS") = "W" Then
+                            ElseIf drNurseAssessment("NAC_INSTRUCTIONS").ToString = "W" Then
                                 chkLsInstructions.SelectedValue = "3"
-                            ElseIf drNurseAssessment("NAC_INSTRUCTIONS") = "Others" Then
+                            ElseIf drNurseAssessment("NAC_INSTRUCTIONS").ToString = "Others" Then
                                 chkLsInstructions.SelectedValue = "4"
-                            ElseIf drNurseAssessment("NAC_INSTRUCTIONS") <> "" Then
+                            ElseIf drNurseAssessment("NAC_INSTRUCTIONS").ToString <> "" Then
                                 chkLsInstructions.SelectedValue = "4"
                                 txtInstructionOthers.Value = drNurseAssessment("NAC_INSTRUCTIONS").ToString
                             End If

@@ -137,7 +137,7 @@ Partial Public Class caredesk_ernursesassessment_aspx
         Me.WriteUTF8ResourceString(__w, 22952, 4578, True)
         __w.Write(HttpUtility.JavaScriptStringEncode(Request("EntryFrom")))
         Me.WriteUTF8ResourceString(__w, 27530, 2328, True)
-        __w.Write(HttpUtility.JavaScriptStringEncode(Request("VisitDate").ToString()))
+        __w.Write(HttpUtility.JavaScriptStringEncode(Request("VisitDate")))
         Me.WriteUTF8ResourceString(__w, 29858, 7128, True)
         __w.Write(HttpUtility.JavaScriptStringEncode(Request("pt_no")))
         __w.Write("' + '&VisitNo=' + '")

@@ -50,6 +50,11 @@ Public Class NotesTests
         AddNote(browser, page, Today & " 09:00", "Vitals taken")
         Assert.Equal("Notes already added", AddNote(browser, page, Today & " 09:00", "Vitals taken"))
         Assert.Equal({"Vitals taken"}, browser.Values("$hdnNRDesc"))
+        browser.Post(page, Site.Posted(browser.Names("imgDelete")(0)))
+        AddNote(browser, page, Today & " 09:00", "Vitals taken")
+        AddNote(browser, page, Today & " 10:00", "Patient's BP taken")
+        Assert.Equal("Notes already added", AddNote(browser, page, Today & " 10:00", "Patient's BP taken"))
+        Assert.Equal({"Vitals taken", "Patient's BP taken"}, browser.Values("$hdnNRDesc"))
     End Sub
 
     <Fact>

@@ -58,6 +58,9 @@ Public Class PainTests
         AddPain(browser, page, "Chest", "6", "Constant", "2 hours", "1")
         Assert.Equal("Pain details already added", AddPain(browser, page, "Chest", "6", "Constant", "2 hours", "3"))
         Assert.Equal({"Chest"}, browser.Values("$hdnPainLocation"))
+        browser.Post(page, Site.Posted("rbtnlPresenceofPain", "0", browser.Names("$DietListingimgDelete")(0)))
+        AddPain(browser, page, "Chest", "6", "Constant", "2 hours", "3")
+        Assert.Equal({"Chest"}, browser.Values("$hdnPainLocation"))
     End Sub
 
     <Fact>

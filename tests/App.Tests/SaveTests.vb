@@ -86,6 +86,36 @@ Public Class SaveTests
     End Sub
 
     <Fact>
+    Public Sub ASaveThatFailsSaysSoAndStoresNothing()
+        Dim id As String = Site.NewId()
+        Dim page As String = Site.NewVisit(id)
+        Dim browser As New Site(id, "Nurse " & id, id)
+        browser.Open(page)
+        browser.Post(page, Site.Posted("txtchiefCompl", "Fever", "txtPara", "two", "btnSave", "Save"))
+        Assert.Equal("Unable to save nurse assessments", browser.Warning())
+        Assert.Equal(0L, Site.Sql("SELECT count(*) FROM nurse_assessment WHERE pt_no = @p0", id))
+
+        browser.Post(page, Site.Posted("txtchiefCompl", "Fever", "txtPara", "2", "btnSave", "Save"))
+        browser.Open(page)
+        Site.Sql("DELETE FROM nurse_assessment WHERE pt_no = @p0", id)
+        browser.Post(page, Site.Posted("txtchiefCompl", "Fever and cough", "btnSave", "Save"))
+        Assert.Equal("Unable to save nurse assessments", browser.Warning())
+    End Sub
+
+    <Fact>
+    Public Sub AnInstructionGivenWithNoneChosenReopensWithTheRest()
+        Dim id As String = Site.NewId()
+        Dim page As String = Site.NewVisit(id)
+        Dim browser As New Site(id, "Nurse " & id, id)
+        browser.Open(page)
+        browser.Post(page, Site.Posted("txtchiefCompl", "Fever", "chkLstInstrnGiven", "0", "chkLsInstructions", Nothing, "rbtnlPresenceofPain", "1", "btnSave", "Save"))
+        browser.Open(page)
+        Dim shown = Site.FormFields(browser.Html)
+        Assert.Equal("0", shown("chkLstInstrnGiven"))
+        Assert.Equal("1", shown("rbtnlPresenceofPain"))
+    End Sub
+
+    <Fact>
     Public Sub AnEarlierEntryReopensByItsDateAndNumber()
         Dim id As String = Site.NewId()
         Dim page As String = Site.NewVisit(id)
