@@ -66,52 +66,52 @@ Partial Public Class caredesk_ernursesassessment_aspx
 
       ' The row's first cell opens here and holds the per-row hidden values, so they post back
       ' with the row without being shown.
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(""&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                <tr>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    <td class=''>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                <tr>" & vbCrLf & "                                                    <td class=''>" & vbCrLf & "                                                        "))
 
       Dim __ctrl4 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control39()
       __parser.AddParsedSubObject(__ctrl4)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl5 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control40()
       __parser.AddParsedSubObject(__ctrl5)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl6 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control41()
       __parser.AddParsedSubObject(__ctrl6)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl7 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control42()
       __parser.AddParsedSubObject(__ctrl7)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl8 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control43()
       __parser.AddParsedSubObject(__ctrl8)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl9 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control44()
       __parser.AddParsedSubObject(__ctrl9)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl10 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control45()
       __parser.AddParsedSubObject(__ctrl10)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl11 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control46()
       __parser.AddParsedSubObject(__ctrl11)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl12 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control47()
       __parser.AddParsedSubObject(__ctrl12)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl13 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control48()
       __parser.AddParsedSubObject(__ctrl13)
@@ -125,12 +125,12 @@ Partial Public Class caredesk_ernursesassessment_aspx
       __parser.AddParsedSubObject(__ctrl15)
 
       ' The delete button sits alone in a narrow second cell, 10px wide.
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    </td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    <td class='' style="&"""width: 10px"""&">"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td class='' style="&"""width: 10px"""&">" & vbCrLf & "                                                        "))
 
       Dim __ctrl16 As System.Web.UI.WebControls.ImageButton = __BuildControl__control51()
       __parser.AddParsedSubObject(__ctrl16)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    </td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                </tr>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                            "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    </td>" & vbCrLf & "                                                </tr>" & vbCrLf & "                                            "))
 
    End Sub
 
@@ -449,97 +449,97 @@ Partial Public Class caredesk_ernursesassessment_aspx
 
       Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(""&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                <tr>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    <td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                <tr>" & vbCrLf & "                                                    <td>" & vbCrLf & "                                                        "))
 
       Dim __ctrl36 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control53()
       __parser.AddParsedSubObject(__ctrl36)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl37 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control54()
       __parser.AddParsedSubObject(__ctrl37)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl38 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control55()
       __parser.AddParsedSubObject(__ctrl38)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl39 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control56()
       __parser.AddParsedSubObject(__ctrl39)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    </td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    <td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td>" & vbCrLf & "                                                        "))
 
       Dim __ctrl40 As System.Web.UI.HtmlControls.HtmlInputText = __BuildControl__control57()
       __parser.AddParsedSubObject(__ctrl40)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl41 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control58()
       __parser.AddParsedSubObject(__ctrl41)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    </td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    <td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td>" & vbCrLf & "                                                        "))
 
       Dim __ctrl42 As System.Web.UI.WebControls.DropDownList = __BuildControl__control59()
       __parser.AddParsedSubObject(__ctrl42)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl43 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control60()
       __parser.AddParsedSubObject(__ctrl43)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl44 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control61()
       __parser.AddParsedSubObject(__ctrl44)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    </td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    <td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td>" & vbCrLf & "                                                        "))
 
       Dim __ctrl45 As System.Web.UI.HtmlControls.HtmlInputText = __BuildControl__control62()
       __parser.AddParsedSubObject(__ctrl45)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl46 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control63()
       __parser.AddParsedSubObject(__ctrl46)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    </td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    <td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td>" & vbCrLf & "                                                        "))
 
       Dim __ctrl47 As System.Web.UI.WebControls.DropDownList = __BuildControl__control64()
       __parser.AddParsedSubObject(__ctrl47)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl48 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control65()
       __parser.AddParsedSubObject(__ctrl48)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl49 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control66()
       __parser.AddParsedSubObject(__ctrl49)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    </td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    <td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td>" & vbCrLf & "                                                        "))
 
       Dim __ctrl50 As System.Web.UI.HtmlControls.HtmlInputText = __BuildControl__control67()
       __parser.AddParsedSubObject(__ctrl50)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl51 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control68()
       __parser.AddParsedSubObject(__ctrl51)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    </td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    <td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td>" & vbCrLf & "                                                        "))
 
       Dim __ctrl52 As System.Web.UI.HtmlControls.HtmlInputText = __BuildControl__control69()
       __parser.AddParsedSubObject(__ctrl52)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                        "))
 
       Dim __ctrl53 As System.Web.UI.HtmlControls.HtmlInputHidden = __BuildControl__control70()
       __parser.AddParsedSubObject(__ctrl53)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    </td>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                    <td class=''>"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                                    </td>" & vbCrLf & "                                                    <td class=''>" & vbCrLf & "                                                        "))
 
       Dim __ctrl54 As System.Web.UI.WebControls.ImageButton = __BuildControl__control71()
       __parser.AddParsedSubObject(__ctrl54)
@@ -586,12 +586,12 @@ Partial Public Class caredesk_ernursesassessment_aspx
 
       Dim __parser As System.Web.UI.IParserAccessor = __ctrl1
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(""&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                        "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                        "))
 
       Dim __ctrl55 As System.Web.UI.WebControls.Repeater = __BuildControlRptrPainAssess()
       __parser.AddParsedSubObject(__ctrl55)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                    "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                    "))
 
       __ctrl = __ctrl1
 
@@ -603,12 +603,12 @@ Partial Public Class caredesk_ernursesassessment_aspx
 
       Dim __parser As System.Web.UI.IParserAccessor = __ctrl
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(""&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                    "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                    "))
 
       Dim __ctrl56 As System.Web.UI.HtmlControls.HtmlGenericControl = __BuildControldiv_PainAssess()
       __parser.AddParsedSubObject(__ctrl56)
 
-      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"                                "))
+      __parser.AddParsedSubObject(New System.Web.UI.LiteralControl(vbCrLf & "                                "))
 
    End Sub
 
