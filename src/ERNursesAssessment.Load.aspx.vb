@@ -129,7 +129,7 @@ Partial Public Class CareDesk_ERNursesAssessment
         chkLsInstructions.ClearSelection()
         hdnNaCode.Value = 0
         hdnNaSlno.Value = 0
-        hdnPageMode.Value = 0
+        hdnPageMode.Value = AssessmentMode.[New]
         hdnVsSlno.Value = 0
 
     End Sub
@@ -184,7 +184,7 @@ Partial Public Class CareDesk_ERNursesAssessment
                         hdnNaSlno.Value = ""
                     End If
 
-                    hdnPageMode.Value = 1
+                    hdnPageMode.Value = AssessmentMode.Edit
 
                     If Not IsDBNull(dtNurse.Rows(0)("ENT_DATE")) Then
                         Dim ssdt As String = _genFun.GetDateString(dtNurse.Rows(0)("ENT_DATE"), "dd/MM/yyyy HH:mm:ss")
@@ -210,7 +210,7 @@ Partial Public Class CareDesk_ERNursesAssessment
                     hdnVsSlno.Value = Request("VisitNo")
                     hdnNaCode.Value = 0
                     hdnNaSlno.Value = 0
-                    hdnPageMode.Value = 0
+                    hdnPageMode.Value = AssessmentMode.[New]
                 End If
 
                 If valdate = 0 Then
@@ -218,14 +218,14 @@ Partial Public Class CareDesk_ERNursesAssessment
                         PrevData = "Previous"
                         Resultset = "PrevHistory"
                         LoadPrevNextAssessments(vsdate, CType(Request("NASLNO"), Integer), PrevData, Request("pt_no"), Request("DoCode"))
-                        hdnPageMode.Value = 0
+                        hdnPageMode.Value = AssessmentMode.[New]
                     End If
                 End If
 
 
 
                 If Not IsNothing(Request("ENTDate")) And hdnNewMode.Value = "0" Then
-                    hdnPageMode.Value = 1
+                    hdnPageMode.Value = AssessmentMode.Edit
                 End If
 
                 Session("dtNurse") = dtNurse

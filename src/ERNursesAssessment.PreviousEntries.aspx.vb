@@ -86,7 +86,7 @@ Partial Public Class CareDesk_ERNursesAssessment
             ' Null keys fall back to "0", not an empty string.
             hdnNaCode.Value = CStr(IIf(Not IsDBNull(row.Item("NA_CODE")), row.Item("NA_CODE"), "0"))
             hdnNaSlno.Value = CStr(IIf(Not IsDBNull(row.Item("NA_SLNO")), row.Item("NA_SLNO"), "0"))
-            hdnPageMode.Value = CStr(0)
+            hdnPageMode.Value = AssessmentMode.[New]
             txtchiefCompl.Value = CStr(IIf(Not IsDBNull(row.Item("NAC_COMPLAINT")), row.Item("NAC_COMPLAINT"), ""))
         Catch ex As Exception
             _genFun.AddToLogFile("Method : " + System.Reflection.MethodBase.GetCurrentMethod().Name + " , Exception: " + ex.Message + " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
