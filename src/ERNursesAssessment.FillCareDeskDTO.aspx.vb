@@ -27,7 +27,7 @@ Partial Public Class CareDesk_ERNursesAssessment
 
                 _objCareDeskdto.PageMode = hdnPageMode.Value
                 _objCareDeskdto.VisitStatus = Request("VisitStatus")
-                _objCareDeskdto.VisltSlNo = hdnVsSlno.Value
+                _objCareDeskdto.VisitSlNo = hdnVsSlno.Value
                 _objCareDeskdto.NACode = hdnNaCode.Value
                 _objCareDeskdto.NASlno = hdnNaSlno.Value
 

@@ -242,7 +242,7 @@ Partial Public Class CareDesk_ERNursesAssessment
                 hdnDeptCode.Value = ""
             End If
 
-            LoadPreviousAdmissions(vsdate)
+            LoadPreviousEntries(vsdate)
 
 
         Catch ex As Exception
@@ -257,19 +257,19 @@ Partial Public Class CareDesk_ERNursesAssessment
 
 
         Try
-            Dim dtstockDetails As DataTable
+            Dim dtAssessment As DataTable
             Dim nursenotes As String
-            dtstockDetails = _objCaredeskBLL.LoadPrevNextAsssessments(ENT_date, NaSlno, PrevData, Request("pt_no"), Request("DoCode"), "ERASSESSMENT")
+            dtAssessment = _objCaredeskBLL.LoadPrevNextAssessments(ENT_date, NaSlno, PrevData, Request("pt_no"), Request("DoCode"), "ERASSESSMENT")
             Dim TableNursepain As DataTable = _objCaredeskBLL.GetPainAssessments(NaSlno)
             Dim dtNursingnotes As DataTable = _objCaredeskBLL.GetERNursesNotes(NaSlno, PrevData, Request("pt_no"), Request("DoCode"))
 
-            If dtstockDetails IsNot Nothing AndAlso dtstockDetails.Rows.Count > 0 Then
+            If dtAssessment IsNot Nothing AndAlso dtAssessment.Rows.Count > 0 Then
                 If Resultset = "PrevHistory" Then
-                    LoadPreviousValuestoControls(dtstockDetails)
+                    LoadPreviousValuestoControls(dtAssessment)
                 Else
-                    LoadValuestoControls(dtstockDetails)
+                    LoadValuestoControls(dtAssessment)
                 End If
-                If dtstockDetails IsNot Nothing Then
+                If dtAssessment IsNot Nothing Then
                     nursenotes = _objCaredeskBLL.GetNurseNotesOnDate(Request("Pt_No"), Request("VisitNo"), NaSlno)
                     If hdnBlockEdit.Value = True Then
                         If Not String.IsNullOrEmpty(nursenotes) Then
@@ -289,35 +289,35 @@ Partial Public Class CareDesk_ERNursesAssessment
                     If TableNursepain IsNot Nothing AndAlso TableNursepain.Rows.Count > 0 Then
                         TableNursepain.Columns.Add(New DataColumn("NP_INTENSITYDESC"))
                         Dim i As Integer = 0
-                        Dim triage As DataRow
+                        Dim painRow As DataRow
 
-                        For Each triage In TableNursepain.Rows
-                            Dim intensity As Object = triage("NP_INTENSITY")
+                        For Each painRow In TableNursepain.Rows
+                            Dim intensity As Object = painRow("NP_INTENSITY")
                             If intensity = 0 Then
-                                triage("NP_INTENSITYDESC") = "0-No Pain"
+                                painRow("NP_INTENSITYDESC") = "0-No Pain"
                             ElseIf intensity = 1 Then
-                                triage("NP_INTENSITYDESC") = "1"
+                                painRow("NP_INTENSITYDESC") = "1"
                             ElseIf intensity = 2 Then
-                                triage("NP_INTENSITYDESC") = "2-Mild Pain"
+                                painRow("NP_INTENSITYDESC") = "2-Mild Pain"
                             ElseIf intensity = 3 Then
-                                triage("NP_INTENSITYDESC") = "3"
+                                painRow("NP_INTENSITYDESC") = "3"
                             ElseIf intensity = 4 Then
-                                triage("NP_INTENSITYDESC") = "4-Moderate Pain"
+                                painRow("NP_INTENSITYDESC") = "4-Moderate Pain"
                             ElseIf intensity = 5 Then
-                                triage("NP_INTENSITYDESC") = "5"
+                                painRow("NP_INTENSITYDESC") = "5"
                             ElseIf intensity = 6 Then
-                                triage("NP_INTENSITYDESC") = "6-Severe Pain"
+                                painRow("NP_INTENSITYDESC") = "6-Severe Pain"
                             ElseIf intensity = 7 Then
-                                triage("NP_INTENSITYDESC") = "7"
+                                painRow("NP_INTENSITYDESC") = "7"
                             ElseIf intensity = 8 Then
-                                triage("NP_INTENSITYDESC") = "8-Very Severe Pain"
+                                painRow("NP_INTENSITYDESC") = "8-Very Severe Pain"
                             ElseIf intensity = 9 Then
-                                triage("NP_INTENSITYDESC") = "9"
+                                painRow("NP_INTENSITYDESC") = "9"
                             ElseIf intensity = 10 Then
-                                triage("NP_INTENSITYDESC") = "10-Worst Possible Pain"
+                                painRow("NP_INTENSITYDESC") = "10-Worst Possible Pain"
                             End If
                             TableNursepain.AcceptChanges()
-                        Next triage
+                        Next painRow
 
 
                         TableNursepain.Columns.Add("ItemCancel")
@@ -326,7 +326,7 @@ Partial Public Class CareDesk_ERNursesAssessment
                     End If
                 End If
 
-                LoadPreviousAdmissions(ENT_date)
+                LoadPreviousEntries(ENT_date)
 
             Else
                 ShowMessage("No details found!..", True)

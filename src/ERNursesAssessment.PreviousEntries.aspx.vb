@@ -9,7 +9,7 @@ Partial Public Class CareDesk_ERNursesAssessment
 
     Protected WithEvents EntryDate As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 
-    Private Sub LoadPreviousAdmissions(ENT_Date As DateTime)
+    Private Sub LoadPreviousEntries(ENT_Date As DateTime)
         Dim objGenFun As New GenFunction
         Dim dtnursess As DataTable = New DataTable
         Try
@@ -18,11 +18,11 @@ Partial Public Class CareDesk_ERNursesAssessment
             ' the catch below logs it instead of failing the page.
             dtnursess = Session("dtNurse")
             Dim strPreviousNurseList As String = ""
-            Dim strIpAdmissionDate As String = ""
+            Dim strEntryDate As String = ""
             Dim strOption As String = ""
 
 
-            strIpAdmissionDate = ""
+            strEntryDate = ""
 
             strPreviousNurseList = "<ul style='padding-left: 0px; margin-top: 0px;'>"
             strPreviousNurseList = "<h2 style='margin: 0px;padding: 5px;color: white;font-size: 14px;background-color:  rgb(16, 144, 216);'>"
@@ -57,12 +57,12 @@ Partial Public Class CareDesk_ERNursesAssessment
                 ' A null entry date still adds an empty span, so the item stays in the list
                 ' without a visible date.
                 If Not IsDBNull(dtnursess.Rows(j)("ENT_DATE")) Then
-                    strIpAdmissionDate = objGenFun.GetDateString(CDate(dtnursess.Rows(j)("ENT_DATE")), "dd/MMM/yyyy HH:mm:ss")
+                    strEntryDate = objGenFun.GetDateString(CDate(dtnursess.Rows(j)("ENT_DATE")), "dd/MMM/yyyy HH:mm:ss")
                 Else
-                    strIpAdmissionDate = ""
+                    strEntryDate = ""
                 End If
 
-                strPreviousNurseList += "<span class='DClass'>" & strIpAdmissionDate & "</span> "
+                strPreviousNurseList += "<span class='DClass'>" & strEntryDate & "</span> "
 
 
                 strPreviousNurseList += "</li>"

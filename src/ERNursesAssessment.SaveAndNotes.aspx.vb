@@ -91,7 +91,7 @@ Partial Class CareDesk_ERNursesAssessment
 
             If RtnVal Then
                 With _objCareDeskdto
-                    _genFun.RunScript(Me, "window.open('ERNursesAssessment.aspx?NASLNO=" & CStr(_objCareDeskdto.NASlno) & "&VisitDate=" & _objCareDeskdto.VisitDate.ToString("dd/MM/yyyy") & "&Pt_No=" & _objCareDeskdto.PatientNo & "&VisitNo=" & _objCareDeskdto.VisltSlNo & "&DoCode=" & _objCareDeskdto.DocCode & "','_self')", True)
+                    _genFun.RunScript(Me, "window.open('ERNursesAssessment.aspx?NASLNO=" & CStr(_objCareDeskdto.NASlno) & "&VisitDate=" & _objCareDeskdto.VisitDate.ToString("dd/MM/yyyy") & "&Pt_No=" & _objCareDeskdto.PatientNo & "&VisitNo=" & _objCareDeskdto.VisitSlNo & "&DoCode=" & _objCareDeskdto.DocCode & "','_self')", True)
                     _genFun.RunScript(Me, "ShowError('Info','Data Saved');", False)
                     _genFun.RunScript(Me, "document.location.reload();", False)
                 End With

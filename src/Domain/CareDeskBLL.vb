@@ -41,7 +41,7 @@ Namespace Cylaza.Sysatro.CAS.Domain
         ''' The entry NA_SLNO; with prevData "Previous", the patient's latest assessment of the type
         ''' made before entDate (before now where entDate is Date.MinValue).
         ''' </summary>
-        Public Function LoadPrevNextAsssessments(ByVal entDate As Date, ByVal naSlno As Integer, ByVal prevData As String, ByVal ptNo As String, ByVal doCode As String, ByVal assessmentType As String) As DataTable
+        Public Function LoadPrevNextAssessments(ByVal entDate As Date, ByVal naSlno As Integer, ByVal prevData As String, ByVal ptNo As String, ByVal doCode As String, ByVal assessmentType As String) As DataTable
             If prevData = "Previous" Then
                 Return Query("SELECT * FROM nurse_assessment WHERE pt_no = @p0 AND na_type = @p1 AND ent_date < @p2 ORDER BY ent_date DESC, na_slno DESC LIMIT 1", ptNo, assessmentType, If(entDate = Date.MinValue, Date.Now, entDate))
             End If
@@ -87,7 +87,7 @@ Namespace Cylaza.Sysatro.CAS.Domain
                 Else
                     sql = "INSERT INTO nurse_assessment (" & String.Join(", ", columns) & ", na_type, pt_no, vsc_slno, do_code, ho_code, visit_date, us_code, ent_date, na_code) VALUES (" &
                         String.Join(", ", Enumerable.Range(0, columns.Length + 8).Select(Function(i) "@p" & i)) & ", (SELECT coalesce(max(na_code), 0) + 1 FROM nurse_assessment WHERE pt_no = @p" & (columns.Length + 1) & ")) RETURNING na_slno, na_code"
-                    args.AddRange({"ERASSESSMENT", dto.PatientNo, dto.VisltSlNo, dto.DocCode, dto.MultiHospitalCode, dto.VisitDate, dto.UserCode, If(dto.ENT_DATE = Date.MinValue, Date.Now, dto.ENT_DATE)})
+                    args.AddRange({"ERASSESSMENT", dto.PatientNo, dto.VisitSlNo, dto.DocCode, dto.MultiHospitalCode, dto.VisitDate, dto.UserCode, If(dto.ENT_DATE = Date.MinValue, Date.Now, dto.ENT_DATE)})
                 End If
                 Using reader As NpgsqlDataReader = Command(conn, sql, args.ToArray()).ExecuteReader()
                     If Not reader.Read() Then Throw New InvalidOperationException("No assessment " & dto.NASlno)
