@@ -272,7 +272,6 @@ Partial Public Class CareDesk_ERNursesAssessment
 
 
                 _objCareDeskdto.lstNurseReports = New List(Of NursingReportsDto)
-                Dim RowNo1 As Integer = 1
                 With RptrNursingReports
                     Dim i As Integer
                     For i = 0 To (RptrNursingReports.Items.Count - 1)
@@ -288,7 +287,6 @@ Partial Public Class CareDesk_ERNursesAssessment
                             objNrseRptDto.us_code = CType(.Items(i).FindControl("hdnUsCode"), HtmlInputHidden).Value
 
                             _objCareDeskdto.lstNurseReports.Add(objNrseRptDto)
-                            RowNo1 = RowNo1 + 1
                         End If
                     Next
                 End With

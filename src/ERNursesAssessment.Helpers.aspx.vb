@@ -12,7 +12,7 @@ Partial Public Class CareDesk_ERNursesAssessment
     Public Sub RunScript(ByVal Script As String, Optional ByVal addScriptTag As Boolean = False)
         If addScriptTag Then
             ' Wrapping in document ready delays the script until the page elements exist.
-            Script = "$(document).ready(function() {   " & Script.ToString & "});"
+            Script = "$(document).ready(function() {   " & Script & "});"
         End If
         ' Timestamp plus a random suffix gives each call its own key, since a block registered
         ' twice under the same type and key is added only once. The timestamp changes only once a

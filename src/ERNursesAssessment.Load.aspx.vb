@@ -28,13 +28,11 @@ Partial Public Class CareDesk_ERNursesAssessment
         Dim _objSettingsBll As CASettingsBLL = New CASettingsBLL()
         Dim _tabTriage As DataTable = New DataTable()
         Dim builder As New StringBuilder
-        Dim i As Int32 = 1
         Dim triage As DataRow
         _tabTriage = _objSettingsBll.LoadTriageMaster("")
         If _tabTriage.Rows.Count > 0 Then
             divtriage.Visible = False
             divtriagemaster.Visible = True
-            Dim _tab As New HtmlTable
 
             For Each triage In _tabTriage.Rows
                 If triage("TriageDefault") = "I" Then
@@ -53,7 +51,6 @@ Partial Public Class CareDesk_ERNursesAssessment
                     builder.AppendLine("<input type='radio' class='triageRadio' id='OPtExptnt' value='" & triage("TriageDefault") & "'  name='OPtTriage'/>")
                     builder.AppendLine("<label for='OPtExptnt' class='TriageLblStyle' style='background-color:" & triage("color") & ";cursor:pointer;border:1px solid;color:white;border-color:" & triage("color") & "'><b>" & triage("TriageName") & "</b></label>")
                 End If
-                i += 1
             Next triage
 
 
@@ -137,7 +134,6 @@ Partial Public Class CareDesk_ERNursesAssessment
     Public Sub LoadPatientDetails()
         Dim _objBll As New InPatientBLL
         Dim _tabIp As New DataTable
-        Dim _tabDiag As New DataTable
         Dim _ptname As String
         Dim _docCode As String
         Dim _objDoctorSettingsDto As New DoctorSettingsDto
@@ -288,7 +284,6 @@ Partial Public Class CareDesk_ERNursesAssessment
                     End If
                     If TableNursepain IsNot Nothing AndAlso TableNursepain.Rows.Count > 0 Then
                         TableNursepain.Columns.Add(New DataColumn("NP_INTENSITYDESC"))
-                        Dim i As Integer = 0
                         Dim painRow As DataRow
 
                         For Each painRow In TableNursepain.Rows

@@ -18,11 +18,9 @@ Partial Class CareDesk_ERNursesAssessment
         Dim dtAttendedDoctor As DataTable
         Dim objNurseStationBLL As New NurseStationBLL
         Dim objnurse As DataTable
-        Dim objnurseEr As DataTable
 
         dtAttendedDoctor = New DataTable
         objnurse = New DataTable
-        objnurseEr = New DataTable
         Try
             With dtAssessment
                 ' Only the first row is read. An empty table throws here, the error is logged

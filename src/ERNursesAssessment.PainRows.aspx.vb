@@ -24,7 +24,6 @@ Partial Class CareDesk_ERNursesAssessment
 
         Dim genFn As New GenFunction
         Dim dr As DataRow
-        Dim IntSerial As Integer = 0
         Dim iCount, jCount, kCount As Integer
         dt.Columns.Add("slno")
         dt.Columns.Add("NP_location")
@@ -85,7 +84,6 @@ Partial Class CareDesk_ERNursesAssessment
                         dr("NP_RADIATION") = CType(.Items(iCount).FindControl("hdnRadiation"), HtmlInputHidden).Value
                         dr("ItemCancel") = CType(.Items(iCount).FindControl("hdnItemCancel"), HtmlInputHidden).Value
                         dr("NP_CHARDESC") = CType(.Items(iCount).FindControl("hidPainCharDesc"), HtmlInputHidden).Value
-                        IntSerial = dr("slno")
                         dt.Rows.Add(dr)
                     Next
                 End With
@@ -194,7 +192,6 @@ Partial Class CareDesk_ERNursesAssessment
                         dr("NP_DURATION") = CType(.Items(kCount).FindControl("hdnPainDuration"), HtmlInputHidden).Value
                         dr("NP_RADIATION") = CType(.Items(kCount).FindControl("hdnRadiation"), HtmlInputHidden).Value
                         dr("ItemCancel") = CType(.Items(kCount).FindControl("hdnItemCancel"), HtmlInputHidden).Value
-                        IntSerial = dr("slno")
                         dt.Rows.Add(dr)
                     Next
 

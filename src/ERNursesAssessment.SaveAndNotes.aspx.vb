@@ -16,8 +16,6 @@ Partial Class CareDesk_ERNursesAssessment
 
     Protected Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         'Save nurse assessment
-        Dim objGenfun As New GenFunction
-        Dim strPt_No As String = ""
 
         If txtArrivalTime.Value = "" Then
             _genFun.RunScript(Me, "ShowError('Warning','Please add arrival time'); $('#txtArrivalTime').focus(); ", False)
@@ -91,7 +89,7 @@ Partial Class CareDesk_ERNursesAssessment
 
             If RtnVal Then
                 With _objCareDeskdto
-                    _genFun.RunScript(Me, "window.open('ERNursesAssessment.aspx?NASLNO=" & CStr(_objCareDeskdto.NASlno) & "&VisitDate=" & _objCareDeskdto.VisitDate.ToString("dd/MM/yyyy") & "&Pt_No=" & _objCareDeskdto.PatientNo & "&VisitNo=" & _objCareDeskdto.VisitSlNo & "&DoCode=" & _objCareDeskdto.DocCode & "','_self')", True)
+                    _genFun.RunScript(Me, "window.open('ERNursesAssessment.aspx?NASLNO=" & _objCareDeskdto.NASlno & "&VisitDate=" & _objCareDeskdto.VisitDate.ToString("dd/MM/yyyy") & "&Pt_No=" & _objCareDeskdto.PatientNo & "&VisitNo=" & _objCareDeskdto.VisitSlNo & "&DoCode=" & _objCareDeskdto.DocCode & "','_self')", True)
                     _genFun.RunScript(Me, "ShowError('Info','Data Saved');", False)
                     _genFun.RunScript(Me, "document.location.reload();", False)
                 End With
@@ -109,10 +107,8 @@ Partial Class CareDesk_ERNursesAssessment
         Dim dtItemsN As New DataTable
         Dim objGenfun As GenFunction
         Dim drN As DataRow
-        Dim Counter As Integer
         Dim CounterN As Integer = 0
         Dim j As Integer
-        Counter = 0
         objGenfun = New GenFunction
 
 
@@ -159,7 +155,6 @@ Partial Class CareDesk_ERNursesAssessment
                         drN.Item("us_code") = CType(.Items(j).FindControl("hdnUsCode"), HtmlControls.HtmlInputHidden).Value
                         drN.Item("username") = CType(.Items(j).FindControl("hdnUsrName"), HtmlControls.HtmlInputHidden).Value
 
-                        Counter = CInt(drN.Item("slno"))
                         dtItemsN.Rows.Add(drN)
 
                     Next
@@ -252,7 +247,6 @@ Partial Class CareDesk_ERNursesAssessment
                         drN.Item("us_code") = CType(RptrNursingReports.Items(j).FindControl("hdnUsCode"), HtmlControls.HtmlInputHidden).Value
                         drN.Item("username") = CType(RptrNursingReports.Items(j).FindControl("hdnUsrName"), HtmlControls.HtmlInputHidden).Value
 
-                        Counter = CInt(drN.Item("slno"))
                         dtItemsN.Rows.Add(drN)
                     Next
 
